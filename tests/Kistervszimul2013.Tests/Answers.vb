@@ -94,11 +94,16 @@ Friend Module Program
         Return Double.Parse(Cell, CultureInfo.InvariantCulture)
     End Function
 
-    ''' <summary>Opens Name with "Fájl megnyitása", measures once and closes it; gives the result shown.</summary>
-    Public Function Record(ByVal Main As Form1, ByVal Name As String, Optional ByVal Choice As Integer = 0) As Double
+    ''' <summary>Chooses Name with "Fájl megnyitása"; an existing file gets the Tor_Foly button of Choice.</summary>
+    Public Sub OpenData(ByVal Main As Form1, ByVal Name As String, Optional ByVal Choice As Integer = 0)
         Using New Answers(Main.Megnyitas_ablak, Name, Choice)
             Main.Button_FOpen.PerformClick()
         End Using
+    End Sub
+
+    ''' <summary>Opens Name, measures once and closes it; gives the result shown.</summary>
+    Public Function Record(ByVal Main As Form1, ByVal Name As String, ByVal Choice As Integer) As Double
+        OpenData(Main, Name, Choice)
         Main.Button_Calc.PerformClick()
         Main.Button_FOpen.PerformClick()
         Return CDbl(Main.TextBox1.Text)

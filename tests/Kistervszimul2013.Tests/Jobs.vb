@@ -66,9 +66,7 @@ Public Class Jobs
     Public Sub Jobs3to5_NewFileGetsTheSettingsAndResultOfEachMeasurement()
         Dim Main As Form1 = Start()
         Dim Name As String = NewFile()
-        Using New Answers(Main.Megnyitas_ablak, Name)
-            Main.Button_FOpen.PerformClick()
-        End Using
+        OpenData(Main, Name)
         Assert.Equal("Fájl bezárása", Main.Button_FOpen.Text)
         Assert.Contains(Name, Main.Label3.Text)
         Dim Shown As New List(Of Double)
@@ -115,9 +113,7 @@ Public Class Jobs
     Public Sub Job6_ExitSavesTheOpenFile()
         Dim Main As Form1 = Start()
         Dim Name As String = NewFile()
-        Using New Answers(Main.Megnyitas_ablak, Name)
-            Main.Button_FOpen.PerformClick()
-        End Using
+        OpenData(Main, Name)
         Main.Button_Calc.PerformClick()
         Dim Shown As Double = CDbl(Main.TextBox1.Text)
         Main.Button_exit.PerformClick()
@@ -171,9 +167,7 @@ Public Class Jobs
         Main.Butt_GoAuto.PerformClick()
         Dim Auto As Aut_Measure = Forms.Aut_Measure
         Dim Recording As String = NewFile()
-        Using New Answers(Main.Megnyitas_ablak, Recording)
-            Main.Button_FOpen.PerformClick()
-        End Using
+        OpenData(Main, Recording)
         For Each Refused As String In {NewFile("A" & vbTab & "B", "12" & vbTab & "2"), Recording}
             Using Answer As New Answers(Auto.OpenFile_Aut, Refused)
                 Auto.Butt_AutOpen.PerformClick()
