@@ -119,8 +119,8 @@ Module Module1
         'Ellenőrzi, hogy a 2 tizedesnél több jegyet tartalmaz-e a beírt érték
         'IGAZ, ha nincs benne több tizedes
         Dim minta As Double
-        ' Part beyond two decimals, e.g. 1.234 gives 0.4 (False) and 1.25 gives 0 (True).
-        minta = ertek * 100 - Fix(ertek * 100)
+        ' Part beyond two decimals, e.g. 1.234 or -1.234 gives 0.4 (False) and 1.25 gives 0 (True).
+        minta = Math.Abs(ertek * 100 - Fix(ertek * 100))
         ' Folds rounding results such as 122.99999 back near zero, so they still count as two
         ' decimals.
         If minta > 0.5 Then minta = 1 - minta
@@ -195,11 +195,11 @@ Module Module1
         RndNum = 0
         Dim j As Integer
         For j = 1 To 50
-            Randomize()
             RndNum = RndNum + Rnd()
         Next
-        ' The sum of 50 uniform values in [0,1) has mean 25, so subtracting 25 centres it on zero.
-        RndNum = (RndNum - 25) / Math.Sqrt(5)
+        ' The sum of 50 uniform values in [0,1) has mean 25 and spread Sqrt(50/12), so this makes it
+        ' standard normal.
+        RndNum = (RndNum - 25) / Math.Sqrt(50 / 12)
 
         NormDistr = Mu + Szigma * RndNum
 
@@ -228,6 +228,8 @@ Module Module1
 
         nFactors = CShort(kiserletdata.GetString("nfactors"))
         feltoltve = False
+        ' Seeded once from the timer: NormDistr's draws must follow one sequence, not reseed.
+        Randomize()
 
         ReDim Lx(nFactors), Hx(nFactors), Lxt(nFactors), Hxt(nFactors), X(nFactors), xt(nFactors)
 
@@ -337,7 +339,7 @@ Module Module1
         ' The batch overwrote the shared X, so restore the manual settings from the table's
         ' current-setting column.
         For j = 1 To nFactors
-            X(j) = CDbl(Form1.DataTab(3, j - 1).Value)
+            X(j) = Conv(Form1.DataTab(3, j - 1).Value)
         Next j
 
 

@@ -43,6 +43,11 @@ Public Class Jobs
         Main.DataTab(3, 1).Value = CStr(Resource("Lx2"))
         Main.Button_Calc.PerformClick()
         Assert.Equal(Model(Resource("Hx1"), Resource("Lx2"), Resource("X3")), CDbl(Main.TextBox1.Text), 9)
+
+        ' The noise has the spread Szigma.
+        Dim Draws As Double() = Enumerable.Range(0, 10000).Select(Function(k) NormDistr(0, 1)).ToArray()
+        Dim Mean As Double = Draws.Average()
+        Assert.InRange(Math.Sqrt(Draws.Select(Function(d) (d - Mean) ^ 2).Average()), 0.96, 1.04)
     End Sub
 
     <Fact>
@@ -133,32 +138,40 @@ Public Class Jobs
 
     <Fact>
     Public Sub Job8_PlanGetsResultsWhereItsSettingsLieInRange()
-        Dim Main As Form1 = Start()
-        NoNoise()
-        Dim Plan As String = NewFile("A" & vbTab & "B" & vbTab & "C" & vbTab & "D",
-            "12" & vbTab & "2" & vbTab & "1" & vbTab & "7",
-            "20" & vbTab & "5" & vbTab & "2.5" & vbTab & "8",
-            "25" & vbTab & "2" & vbTab & "1" & vbTab & "9",
-            "abc" & vbTab & "2" & vbTab & "1" & vbTab & "10")
-        Main.Butt_GoAuto.PerformClick()
-        Dim Auto As Aut_Measure = Forms.Aut_Measure
-        Using New Answers(Auto.OpenFile_Aut, Plan)
-            Auto.Butt_AutOpen.PerformClick()
-        End Using
-        Using Answer As New Answers()
-            Auto.Butt_MeasStart.PerformClick()
-            Assert.Equal(3, Answer.Messages)
-        End Using
-        Assert.False(Auto.Butt_MeasStart.Enabled)
+        ' A manual setting typed with the separator that the culture does not use is kept after the run.
+        Dim Culture As Globalization.CultureInfo = Globalization.CultureInfo.CurrentCulture
+        Globalization.CultureInfo.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Dim Main As Form1 = Start()
+            NoNoise()
+            Main.DataTab(3, 0).Value = "12.5"
+            Dim Plan As String = NewFile("A" & vbTab & "B" & vbTab & "C" & vbTab & "D",
+                "12" & vbTab & "2" & vbTab & "1" & vbTab & "7",
+                "20" & vbTab & "5" & vbTab & "2.5" & vbTab & "8",
+                "25" & vbTab & "2" & vbTab & "1" & vbTab & "9",
+                "abc" & vbTab & "2" & vbTab & "1" & vbTab & "10")
+            Main.Butt_GoAuto.PerformClick()
+            Dim Auto As Aut_Measure = Forms.Aut_Measure
+            Using New Answers(Auto.OpenFile_Aut, Plan)
+                Auto.Butt_AutOpen.PerformClick()
+            End Using
+            Using Answer As New Answers()
+                Auto.Butt_MeasStart.PerformClick()
+                Assert.Equal(3, Answer.Messages)
+            End Using
+            Assert.False(Auto.Butt_MeasStart.Enabled)
 
-        Assert.Equal("A" & vbTab & "B" & vbTab & "C" & vbTab & "EREDMENY" & vbTab & "D", File.ReadLines(Plan).First())
-        Dim Measured As String()() = Rows(Plan)
-        Assert.Equal(Model(12, 2, 1), Numeric(Measured(0)(3)), 9)
-        Assert.Equal(Model(20, 5, 2.5), Numeric(Measured(1)(3)), 9)
-        Assert.Equal({"", ""}, {Measured(2)(3), Measured(3)(3)})
-        Assert.Equal({"7", "8", "9", "10"}, Measured.Select(Function(Row) Row(4)))
-        Assert.Equal(Resource("X1"), X(1))
-        Auto.Close()
+            Assert.Equal("A" & vbTab & "B" & vbTab & "C" & vbTab & "EREDMENY" & vbTab & "D", File.ReadLines(Plan).First())
+            Dim Measured As String()() = Rows(Plan)
+            Assert.Equal(Model(12, 2, 1), Numeric(Measured(0)(3)), 9)
+            Assert.Equal(Model(20, 5, 2.5), Numeric(Measured(1)(3)), 9)
+            Assert.Equal({"", ""}, {Measured(2)(3), Measured(3)(3)})
+            Assert.Equal({"7", "8", "9", "10"}, Measured.Select(Function(Row) Row(4)))
+            Assert.Equal(12.5, X(1))
+            Auto.Close()
+        Finally
+            Globalization.CultureInfo.CurrentCulture = Culture
+        End Try
     End Sub
 
     <Fact>
