@@ -1,8 +1,8 @@
-''' <summary>The jobs of the program, each through its window as its user does it.</summary>
-Public Class Jobs
+''' <summary>What the program does, each through its window as its user does it.</summary>
+Public Class SimulatorTests
 
     <Fact>
-    Public Sub Job1_StartListsTheExperimentsFactors()
+    Public Sub StartListsTheExperimentsFactors()
         Dim Main As Form1 = Start()
         Dim n As Integer = CInt(Resource("nfactors"))
         Assert.Equal(n, Main.DataTab.Rows.Count)
@@ -16,7 +16,7 @@ Public Class Jobs
     End Sub
 
     <Fact>
-    Public Sub Job2_FactorValueIsTakenOnlyWithTwoDecimalsWithinRange()
+    Public Sub FactorValueIsTakenOnlyWithTwoDecimalsWithinRange()
         Dim Main As Form1 = Start()
         Using Answer As New Answers()
             Main.DataTab(3, 0).Value = "12.25"
@@ -31,7 +31,7 @@ Public Class Jobs
     End Sub
 
     <Fact>
-    Public Sub Job3_CalcShowsTheModelsValueWithNoise()
+    Public Sub CalcShowsTheModelsValueWithNoise()
         Dim Main As Form1 = Start()
         Main.Button_Calc.PerformClick()
         Dim First As String = Main.TextBox1.Text
@@ -51,7 +51,7 @@ Public Class Jobs
     End Sub
 
     <Fact>
-    Public Sub Job3_BoxCoxChoosesTheScaleOfTheResult()
+    Public Sub BoxCoxChoosesTheScaleOfTheResult()
         Start()
         NoNoise()
         C(0) -= 1000
@@ -68,7 +68,7 @@ Public Class Jobs
     End Sub
 
     <Fact>
-    Public Sub Jobs3to5_NewFileGetsTheSettingsAndResultOfEachMeasurement()
+    Public Sub NewFileGetsTheSettingsAndResultOfEachMeasurement()
         Dim Main As Form1 = Start()
         Dim Name As String = NewFile()
         OpenData(Main, Name)
@@ -93,7 +93,7 @@ Public Class Jobs
     End Sub
 
     <Fact>
-    Public Sub Job4_ExistingFileIsAppendedToOrClearedOrLeftAlone()
+    Public Sub ExistingFileIsAppendedToOrClearedOrLeftAlone()
         Dim Main As Form1 = Start()
         Dim Earlier As String = "10" & vbTab & "1" & vbTab & "0.5" & vbTab & "42"
         Dim Name As String = NewFile("X1" & vbTab & "X2" & vbTab & "X3" & vbTab & "Eredmeny", Earlier)
@@ -115,7 +115,7 @@ Public Class Jobs
     End Sub
 
     <Fact>
-    Public Sub Job6_ExitSavesTheOpenFile()
+    Public Sub ExitSavesTheOpenFile()
         Dim Main As Form1 = Start()
         Dim Name As String = NewFile()
         OpenData(Main, Name)
@@ -128,7 +128,7 @@ Public Class Jobs
     End Sub
 
     <Fact>
-    Public Sub Job7_HelpOpensTheHelpWindow()
+    Public Sub HelpOpensTheHelpWindow()
         Dim Main As Form1 = Start()
         Main.Button_help.PerformClick()
         Assert.True(Forms.Form2.Visible)
@@ -137,7 +137,7 @@ Public Class Jobs
     End Sub
 
     <Fact>
-    Public Sub Job8_PlanGetsResultsWhereItsSettingsLieInRange()
+    Public Sub PlanGetsResultsWhereItsSettingsLieInRange()
         ' A manual setting typed with the separator that the culture does not use is kept after the run.
         Dim Culture As Globalization.CultureInfo = Globalization.CultureInfo.CurrentCulture
         Globalization.CultureInfo.CurrentCulture = New Globalization.CultureInfo("de-DE")
@@ -175,7 +175,7 @@ Public Class Jobs
     End Sub
 
     <Fact>
-    Public Sub Job8_TooFewColumnsOrAFileInUseLeaveStartOff()
+    Public Sub TooFewColumnsOrAFileInUseLeaveStartOff()
         Dim Main As Form1 = Start()
         Main.Butt_GoAuto.PerformClick()
         Dim Auto As Aut_Measure = Forms.Aut_Measure
@@ -204,7 +204,7 @@ Public Class Jobs
     End Sub
 
     <Fact>
-    Public Sub Job9_InputFileHelpNamesTheNumberOfFactors()
+    Public Sub InputFileHelpNamesTheNumberOfFactors()
         Dim Main As Form1 = Start()
         Main.Butt_GoAuto.PerformClick()
         Forms.Aut_Measure.Butt_help.PerformClick()
