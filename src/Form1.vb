@@ -45,8 +45,7 @@ Public Class Form1
             ' Only the "Aktuális értéke" column is checked, and only once feltoltve is set. X, Lx
             ' and Hx are indexed from 1, hence RowIndex + 1.
             If e.ColumnIndex = 3 And feltoltve Then
-                Dim a1 As DataGridViewCell = DataTab.Item(e.ColumnIndex, e.RowIndex)
-                Dim Ert As Double = Conv(a1.Value)
+                Dim Ert As Double = Conv(DataTab(e.ColumnIndex, e.RowIndex).Value)
 
                 If Not pontossag_ell(Ert) Then
                     MsgBox("Ezt a faktort nem lehet ilyen pontosan beállítani!", MsgBoxStyle.Exclamation)

@@ -107,11 +107,9 @@ Module Module1
     Function TransformX(ByVal X As Double, ByVal Lx As Double, ByVal Hx As Double,
         ByVal Lxt As Double, ByVal Hxt As Double) As Double
 
-        Dim Transzformalt As Double
         ' Linear map of [Lx, Hx] onto [Lxt, Hxt]; e.g. Lx=10, Hx=20, Lxt=-1, Hxt=1 turns X=15 into
         ' 0. Hx must differ from Lx.
-        Transzformalt = Lxt + (Hxt - Lxt) * (X - Lx) / (Hx - Lx)
-        TransformX = Transzformalt
+        TransformX = Lxt + (Hxt - Lxt) * (X - Lx) / (Hx - Lx)
 
     End Function
 
