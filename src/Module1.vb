@@ -19,7 +19,7 @@ Module Module1
     Public CCV(12, 12) As Double 'a megsaccolt hibaszórás együtthatóit tároló mátrix
     Public Vessző As String 'a gépen használt tizedesvessző/pont tárolása itt történik
     Public RndNum As Double
-    Public Y As Double 'a megengedett hiba
+    Public Y As Double 'a szimulált mérés eredménye
     Public Hiba As Double
     Public Szigma As Double 'a normáleloszlási hiba mezőszórása
     Public nFactors As Short 'a szimulálás faktorainak száma
